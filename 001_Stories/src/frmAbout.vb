@@ -4,7 +4,7 @@ Public Class frmAbout
     ''' <summary>
     ''' Ends in a backslash so "key.ini" can be appended directly.
     ''' </summary>
-    Public InstallDir = Environ("SYSTEMDRIVE") + "\Program Files\Example Studio\My Story Teller\"
+    Public InstallDir = Environ("SYSTEMDRIVE") + "\Program Files\PrinoNo Innovations\My Story Teller\"
 
 #Region " Windows Form Designer generated code "
 
