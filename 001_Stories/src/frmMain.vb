@@ -7,6 +7,7 @@ Public Class frmMain
     Public MSAgent
     Public AgentName
     Public Loaded As Boolean = False
+    Public LoadedAgentName
     Public StoryText As String
     Public Counter As Integer
 
@@ -75,8 +76,7 @@ Public Class frmMain
         FileName = dlgOpenStory.FileName
         If FileName = "" Then Exit Sub
         FileOpen(2, FileName, OpenMode.Input, OpenAccess.Read, OpenShare.Default)
-        ' The first line is read before the EOF test, so a file with no lines fails at this point.
-        txtStory.Text = LineInput(2) & vbCrLf
+        txtStory.Text = ""
         Do Until EOF(2)
             txtStory.Text = txtStory.Text & LineInput(2) & vbCrLf
         Loop
@@ -91,7 +91,7 @@ Public Class frmMain
         FileName = dlgOpenStory.FileName
         If FileName = "" Then Exit Sub
         FileOpen(2, FileName, OpenMode.Input, OpenAccess.Read, OpenShare.Default)
-        txtStory.Text = LineInput(2) & vbCrLf
+        txtStory.Text = ""
         Do Until EOF(2)
             txtStory.Text = txtStory.Text & LineInput(2) & vbCrLf
         Loop
@@ -133,9 +133,10 @@ Public Class frmMain
         On Error Resume Next
         ' Loaded records that a character was loaded earlier, so the next read unloads it by name
         ' before loading again.
-        If Loaded = True Then Agent1.Characters.Unload(AgentName)
+        If Loaded = True Then Agent1.Characters.Unload(LoadedAgentName)
         Agent1.Characters.Load(AgentName, DataPath)
         Loaded = True
+        LoadedAgentName = AgentName
         MSAgent = Agent1.Characters.Item(AgentName)
         ' &H409 is the English (United States) language ID.
         MSAgent.LanguageID = &H409
@@ -156,9 +157,10 @@ Public Class frmMain
 
         DataPath = InstallDir & AgentName & ".acs"
         On Error Resume Next
-        If Loaded = True Then Agent1.Characters.Unload(AgentName)
+        If Loaded = True Then Agent1.Characters.Unload(LoadedAgentName)
         Agent1.Characters.Load(AgentName, DataPath)
         Loaded = True
+        LoadedAgentName = AgentName
         MSAgent = Agent1.Characters.Item(AgentName)
         MSAgent.LanguageID = &H409
         MSAgent.Balloon.Style = MSAgent.Balloon.Style And (Not 1)

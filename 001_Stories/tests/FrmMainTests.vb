@@ -121,6 +121,13 @@ Public Class FrmMainTests
         Assert.Equal("Once upon a time" & vbCrLf & "The end" & vbCrLf, Story.Text)
         Assert.Equal({"Remember...", "Open"}, Answering(Choose(Main, 0, 1), OK, Reply("Cancel")))
         Assert.Equal("Once upon a time" & vbCrLf & "The end" & vbCrLf, Story.Text)
+        ' An empty file gives an empty story, and each open closes the file for the next.
+        File.WriteAllText(StoryFile, "")
+        For Each open In {Press(Main, "btnOpen"), Choose(Main, 0, 1)}
+            Story.Text = "Once upon a time"
+            Assert.Equal({"Remember...", "Open"}, Answering(open, OK, Reply("Open", StoryFile)))
+            Assert.Equal("", Story.Text)
+        Next
     End Sub
 
     <Fact>
@@ -148,7 +155,7 @@ Public Class FrmMainTests
             Console.SetOut(before)
         End Try
         Dim reading = Function(name As String, position As String, text As String) {name & ": Load " & Main.InstallDir & name & ".acs", name & ": Show", name & ": MoveTo " & position, name & ": Play Read", name & ": Speak " & text, name & ": Play ReadReturn", name & ": Hide"}
-        Assert.Equal(reading("Merlin", "450,250", "Once upon a time").Concat(reading("Genie", "400,175", "The end")), output.ToString().Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries))
+        Assert.Equal(reading("Merlin", "450,250", "Once upon a time").Concat({"Merlin: Unload"}).Concat(reading("Genie", "400,175", "The end")), output.ToString().Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries))
     End Sub
 
     <Fact>
